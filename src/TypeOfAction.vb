@@ -1,0 +1,7 @@
+''' <summary>
+''' The kind of a planned sync step.
+''' </summary>
+Friend Enum TypeOfAction
+    Copy
+    Delete
+End Enum
