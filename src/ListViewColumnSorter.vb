@@ -27,6 +27,6 @@ Friend NotInheritable Class ListViewColumnSorter
 
         ' Case-insensitive text order; any Order other than Ascending, including None, reverses
         ' it.
-        Return (If(Order = SortOrder.Ascending, 1, -1)) * [String].Compare(x_.SubItems(Me.SortColumn).Text, y_.SubItems(Me.SortColumn).Text, True)
+        Return If(Order = SortOrder.Ascending, 1, -1) * String.Compare(x_.SubItems(Me.SortColumn).Text, y_.SubItems(Me.SortColumn).Text, True)
     End Function
 End Class
